@@ -651,6 +651,18 @@ Public Class ContextMenuManager
             MenuName = CObj(CTL).GroupFieldDescriptor.Name
         End If
 
+        If CTL.GetType.ToString = "Act.Framework.ComponentModel.ContactRecordManagerSelector" Then
+            MenuName = CObj(CTL).ContactFieldDescriptor.Name
+        End If
+
+        If CTL.GetType.ToString = "Act.Framework.ComponentModel.CompanyRecordManagerSelector" Then
+            MenuName = CObj(CTL).CompanyFieldDescriptor.Name
+        End If
+
+        If CTL.GetType.ToString = "Act.Framework.ComponentModel.GroupRecordManagerSelector" Then
+            MenuName = CObj(CTL).GroupFieldDescriptor.Name
+        End If
+
 
         If CTL.GetType.ToString = "Act.UI.PickList.NuPicklistControl" Then
             MenuName = CObj(CTL).ContactFieldDescriptor.Name
