@@ -5,7 +5,7 @@ Public Class formFieldInfo
     Dim DS As DataSet
     Dim FileName As String
     Dim AM As ActManager
-    Dim StoredSize As Size
+    Dim StoredRow As DataRow
 
     ''' <summary>
     ''' This constructor leaves AM, FileName and DS unset, yet Load and SetLanguage both use AM.
@@ -119,11 +119,9 @@ Public Class formFieldInfo
             ' becomes 'O''Brien'. Only the first matching row is used.
             Dim DR() As DataRow = DS.Tables(0).Select("FieldName='" & Replace(RealName, "'", "''") & "'")
             If DR.GetLength(0) > 0 Then
-                ' Width and Height are stored as strings and converted implicitly. Load applies
-                ' them once the form has scaled itself, so they are not scaled a second time.
-                StoredSize = New Size(DR(0)("Width"), DR(0)("Height"))
-                ' RichTextBox.Rtf throws if the stored text is not valid RTF.
-                Me.RTF.Rtf = DR(0)("Description")
+                ' Load applies the row once the form has scaled itself and the editor has its
+                ' handle, so the size is not scaled twice and the formatting is kept.
+                StoredRow = DR(0)
             End If
         Else
             ' All columns are strings, which is also what ReadXml infers from a file written by
@@ -148,8 +146,14 @@ Public Class formFieldInfo
         Me.NicePanel.Resizable = IsEditMode
         Me.RTF.ReadOnly = Not IsEditMode
 
-        ' Setting the stored size raises Resize, which clamps it to 396 x 150.
-        If Not StoredSize.IsEmpty Then Me.Size = StoredSize
+        If Not StoredRow Is Nothing Then
+            ' Width and Height are stored as strings and converted implicitly. Setting them
+            ' raises Resize, which clamps them to 396 x 150.
+            Me.Width = StoredRow("Width")
+            Me.Height = StoredRow("Height")
+            ' RichTextBox.Rtf throws if the stored text is not valid RTF.
+            Me.RTF.Rtf = StoredRow("Description")
+        End If
         ResizeAll()
 
         'create combo

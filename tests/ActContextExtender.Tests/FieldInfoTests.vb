@@ -1,7 +1,7 @@
 Public Class FieldInfoTests
 
     <Fact>
-    Public Sub SavedNoteOpensAgainWithItsTextAndSizeInOneRowPerField()
+    Public Sub SavedNoteOpensAgainWithItsFormattedTextAndSizeInOneRowPerField()
         Using H As New Host
             Dim AM As New ActManager(H.App)
             Dim Other As formFieldInfo = H.OpenNote(AM, "Notes", True)
@@ -12,12 +12,16 @@ Public Class FieldInfoTests
             Note.RTF.Text = "first"
             Note.cmdSave.PerformClick()
             Note.RTF.Text = "second"
+            Note.RTF.SelectAll()
+            Note.cmdBold.PerformClick()
             Note.Size = New Size(500, 300)
             Note.cmdSave.PerformClick()
             Note.Close()
 
             Dim Again As formFieldInfo = H.OpenNote(AM, "O'Brien", False)
             Assert.Equal("second", Again.RTF.Text.TrimEnd())
+            Again.RTF.SelectAll()
+            Assert.True(Again.RTF.SelectionFont.Bold)
             Assert.Equal(New Size(500, 300), Again.Size)
             Dim Saved As New DataSet
             Saved.ReadXml(H.NotesFile)
