@@ -428,8 +428,8 @@ Public Class formFieldInfo
         If DR.GetLength(0) > 0 Then
             'update
             DRNew = DR(0)
-            ' The saved size is the whole form, which LoadData applies again the next time it
-            ' opens.
+            ' The saved size is the whole form, which formFieldInfo_Load applies again the next
+            ' time it opens.
             DRNew("Width") = Me.Width
             DRNew("Height") = Me.Height
             DRNew("Description") = Me.RTF.Rtf
