@@ -33,13 +33,13 @@ Public Class ActManager
     _App = App
     Dim regkey As Microsoft.Win32.RegistryKey
     regkey = Registry.LocalMachine.OpenSubKey("Software\Act\Install")
-    ' Any value other than "DE", including a missing value, selects the US names.
-    If regkey.GetValue("Language") = "DE" Then
+    ' Any value other than "DE", including a missing value or key, selects the US names.
+    If regkey IsNot Nothing AndAlso regkey.GetValue("Language") = "DE" Then
       _lg = enumActVersion.German
     Else
       _lg = enumActVersion.US
     End If
-    regkey.Close()
+    If regkey IsNot Nothing Then regkey.Close()
   End Sub
 
   Public ReadOnly Property GetLanguage() As enumActVersion

@@ -669,8 +669,8 @@ Public Class ContextMenuManager
         End If
 
         ' No type above matched, so the source control is looked up in ActControls, which is
-        ' keyed by a pick list's TextBox.
-        If MenuName = "" Then
+        ' keyed by a pick list's TextBox. A control found in neither leaves MenuName empty.
+        If MenuName = "" AndAlso ActControls.ContainsKey(CTL) Then
             MenuName = GetName(ActControls(CTL))
         End If
         ' Outside the three detail views no event is raised.

@@ -294,9 +294,10 @@ Public Class formFieldInfo
         If comboSize.SelectedValue Is Nothing Then Exit Sub
 
         Try
-            ' SelectedValue is an Object and is converted to Single implicitly.
+            ' SelectedValue is an Object and is converted to Single implicitly. Only the size
+            ' changes; the selection keeps its font family and style.
             Dim FontSize As Single = comboSize.SelectedValue
-            RTF.SelectionFont = New Font(CType(fpFont.SelectedValue, System.Drawing.FontFamily), FontSize, Me.RTF.SelectionFont.Style)
+            RTF.SelectionFont = New Font(Me.RTF.SelectionFont.FontFamily, FontSize, Me.RTF.SelectionFont.Style)
         Catch ex As Exception
 
         Finally
@@ -378,7 +379,7 @@ Public Class formFieldInfo
             Do
                 nFoundStart = InStr(i1, sFont, "\highlight")
                 If nFoundStart = 0 Then
-                    szRich.Append(Mid(sFont, i1, sFont.Length - i1))
+                    szRich.Append(Mid(sFont, i1, sFont.Length - i1 + 1))
                     Exit Do
                 End If
                 ' "\highlight" is ten characters long, so this points at its last letter. The

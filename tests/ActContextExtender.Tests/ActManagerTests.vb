@@ -5,6 +5,7 @@ Public Class ActManagerTests
     <Theory>
     <InlineData("DE", enumActVersion.German, "Symbolleiste Kontaktdetail")>
     <InlineData("FR", enumActVersion.US, "Contact Detail Toolbar")>
+    <InlineData(Nothing, enumActVersion.US, "Contact Detail Toolbar")>
     Public Sub LanguageComesFromTheHostsRegistryValue(ByVal Language As String, ByVal Expected As enumActVersion, ByVal ToolBar As String)
         Using H As New Host(Language)
             Dim AM As New ActManager(H.App)

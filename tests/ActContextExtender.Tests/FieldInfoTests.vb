@@ -64,6 +64,9 @@ Public Class FieldInfoTests
             Note.RTF.Select(6, 5)
             Assert.Equal(FontStyle.Regular, Note.RTF.SelectionFont.Style)
             Assert.NotEqual(14, Note.RTF.SelectionFont.Size)
+            Dim Family As String = Note.RTF.SelectionFont.Name
+            Sizes.SelectedIndex = Sizes.FindStringExact("20")
+            Assert.Equal(New Font(Family, 20), Note.RTF.SelectionFont)
         End Using
     End Sub
 

@@ -1,5 +1,5 @@
-' The stand-in host for one test: its language, a fresh workgroup folder and its window, and a
-' right-click on a field that picks one entry of the field's menu.
+' The stand-in host for one test: its language (no install key when Nothing), a fresh workgroup
+' folder and its window, and a right-click on a field that picks one entry of the field's menu.
 Imports System.Reflection
 Imports Microsoft.Win32
 
@@ -12,7 +12,11 @@ Friend Class Host
     Private ReadOnly Workgroup As String = IO.Path.Combine(IO.Path.GetTempPath(), IO.Path.GetRandomFileName())
 
     Public Sub New(Optional ByVal Language As String = "US")
-        Registry.LocalMachine.CreateSubKey("Software\Act\Install").SetValue("Language", Language)
+        If Language Is Nothing Then
+            Registry.LocalMachine.DeleteSubKey("Software\Act\Install", False)
+        Else
+            Registry.LocalMachine.CreateSubKey("Software\Act\Install").SetValue("Language", Language)
+        End If
         App = New ActApplication(Workgroup)
         App.Show()
         Application.DoEvents()
