@@ -271,7 +271,7 @@ Public Class formFieldInfo
         RTF.SelectionAlignment = HorizontalAlignment.Right
     End Sub
 
-    Private Sub cmdImage_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdCut.Click
+    Private Sub cmdCut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdCut.Click
         Me.RTF.Cut()
     End Sub
 
