@@ -179,8 +179,7 @@ Public Class ActManager
   ''' The icon is built from whatever stream the lookup returns.
   ''' </summary>
   Public Function GetIconFromRessource(ByVal IconName As String) As System.Drawing.Icon
-    Dim icn As New System.Drawing.Icon(GetFromRessource(IconName))
-    Return icn
+    Return New System.Drawing.Icon(GetFromRessource(IconName))
   End Function
   Public Function GetImageFromRessource(ByVal ImageName As String) As System.Drawing.Image
     Return System.Drawing.Image.FromStream(GetFromRessource(ImageName))

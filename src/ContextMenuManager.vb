@@ -143,25 +143,23 @@ Public Class ContextMenuManager
 
 
         If ctl.GetType.ToString = "Act.Framework.ComponentModel.ContactCheckBox" Then
-            Dim CB As Control = ctl
-
             If ReadyControls.Contains("CheckboxContact") Then Exit Sub
 
             Try
 
-                If CB.Enabled Then
+                If ctl.Enabled Then
 
                     ' Checkboxes get a fresh menu, replacing any existing one, and only while
                     ' enabled. A disabled checkbox is not recorded and is retried on the next
                     ' call.
-                    CB.ContextMenu = New ContextMenu()
+                    ctl.ContextMenu = New ContextMenu()
 
-                    If Not CB.ContextMenu Is Nothing Then
+                    If Not ctl.ContextMenu Is Nothing Then
 
                         For Each CME In ContextMenuEntries
 
                             If CME.View = enumViewType.Contact Then
-                                AddToContextMenu(CB.ContextMenu, CME)
+                                AddToContextMenu(ctl.ContextMenu, CME)
                             End If
 
                             ReadyControls.Add("CheckboxContact")
@@ -178,22 +176,20 @@ Public Class ContextMenuManager
         End If
 
         If ctl.GetType.ToString = "Act.Framework.ComponentModel.CompanyCheckBox" Then
-            Dim CB As Control = ctl
-
             If ReadyControls.Contains("CheckboxCompany") Then Exit Sub
 
             Try
 
-                If CB.Enabled Then
+                If ctl.Enabled Then
 
-                    CB.ContextMenu = New ContextMenu()
+                    ctl.ContextMenu = New ContextMenu()
 
-                    If Not CB.ContextMenu Is Nothing Then
+                    If Not ctl.ContextMenu Is Nothing Then
 
                         For Each CME In ContextMenuEntries
 
                             If CME.View = enumViewType.Company Then
-                                AddToContextMenu(CB.ContextMenu, CME)
+                                AddToContextMenu(ctl.ContextMenu, CME)
                             End If
 
                             ReadyControls.Add("CheckboxCompany")
@@ -210,22 +206,20 @@ Public Class ContextMenuManager
         End If
 
         If ctl.GetType.ToString = "Act.Framework.ComponentModel.GroupCheckBox" Then
-            Dim CB As Control = ctl
-
             If ReadyControls.Contains("CheckboxGroup") Then Exit Sub
 
             Try
 
-                If CB.Enabled Then
+                If ctl.Enabled Then
 
-                    CB.ContextMenu = New ContextMenu
+                    ctl.ContextMenu = New ContextMenu
 
-                    If Not CB.ContextMenu Is Nothing Then
+                    If Not ctl.ContextMenu Is Nothing Then
 
                         For Each CME In ContextMenuEntries
 
                             If CME.View = enumViewType.Group Then
-                                AddToContextMenu(CB.ContextMenu, CME)
+                                AddToContextMenu(ctl.ContextMenu, CME)
                             End If
 
                             ReadyControls.Add("CheckboxGroup")
@@ -242,22 +236,20 @@ Public Class ContextMenuManager
         End If
 
         If ctl.GetType.ToString = "Act.Framework.ComponentModel.ContactRecordManagerSelector" Then
-            Dim CB As Control = ctl
-
             If ReadyControls.Contains("ManagerContact") Then Exit Sub
 
             Try
 
                 ' Record managers and memos keep their existing menu, and the entries are
                 ' appended to it. A new menu is created only when there is none.
-                If CB.ContextMenu Is Nothing Then CB.ContextMenu = New ContextMenu()
+                If ctl.ContextMenu Is Nothing Then ctl.ContextMenu = New ContextMenu()
 
-                If Not CB.ContextMenu Is Nothing Then
+                If Not ctl.ContextMenu Is Nothing Then
 
                     For Each CME In ContextMenuEntries
 
                         If CME.View = enumViewType.Contact Then
-                            AddToContextMenu(CB.ContextMenu, CME)
+                            AddToContextMenu(ctl.ContextMenu, CME)
                         End If
 
                         ReadyControls.Add("ManagerContact")
@@ -272,20 +264,18 @@ Public Class ContextMenuManager
         End If
 
         If ctl.GetType.ToString = "Act.Framework.ComponentModel.CompanyRecordManagerSelector" Then
-            Dim CB As Control = ctl
-
             If ReadyControls.Contains("ManagerCompany") Then Exit Sub
 
             Try
 
-                If CB.ContextMenu Is Nothing Then CB.ContextMenu = New ContextMenu()
+                If ctl.ContextMenu Is Nothing Then ctl.ContextMenu = New ContextMenu()
 
-                If Not CB.ContextMenu Is Nothing Then
+                If Not ctl.ContextMenu Is Nothing Then
 
                     For Each CME In ContextMenuEntries
 
                         If CME.View = enumViewType.Company Then
-                            AddToContextMenu(CB.ContextMenu, CME)
+                            AddToContextMenu(ctl.ContextMenu, CME)
                         End If
 
                         ReadyControls.Add("ManagerCompany")
@@ -301,20 +291,18 @@ Public Class ContextMenuManager
 
 
         If ctl.GetType.ToString = "Act.Framework.ComponentModel.GroupRecordManagerSelector" Then
-            Dim CB As Control = ctl
-
             If ReadyControls.Contains("ManagerGroup") Then Exit Sub
 
             Try
 
-                If CB.ContextMenu Is Nothing Then CB.ContextMenu = New ContextMenu()
+                If ctl.ContextMenu Is Nothing Then ctl.ContextMenu = New ContextMenu()
 
-                If Not CB.ContextMenu Is Nothing Then
+                If Not ctl.ContextMenu Is Nothing Then
 
                     For Each CME In ContextMenuEntries
 
                         If CME.View = enumViewType.Group Then
-                            AddToContextMenu(CB.ContextMenu, CME)
+                            AddToContextMenu(ctl.ContextMenu, CME)
                         End If
 
                         ReadyControls.Add("ManagerGroup")
@@ -329,20 +317,18 @@ Public Class ContextMenuManager
         End If
 
         If ctl.GetType.ToString = "Act.Framework.ComponentModel.ContactMemoControl" Then
-            Dim CB As Control = ctl
-
             If ReadyControls.Contains("MemoContact") Then Exit Sub
 
             Try
 
-                If CB.ContextMenu Is Nothing Then CB.ContextMenu = New ContextMenu()
+                If ctl.ContextMenu Is Nothing Then ctl.ContextMenu = New ContextMenu()
 
-                If Not CB.ContextMenu Is Nothing Then
+                If Not ctl.ContextMenu Is Nothing Then
 
                     For Each CME In ContextMenuEntries
 
                         If CME.View = enumViewType.Contact Then
-                            AddToContextMenu(CB.ContextMenu, CME)
+                            AddToContextMenu(ctl.ContextMenu, CME)
                         End If
 
                         ReadyControls.Add("MemoContact")
@@ -357,20 +343,18 @@ Public Class ContextMenuManager
         End If
 
         If ctl.GetType.ToString = "Act.Framework.ComponentModel.CompanyMemoControl" Then
-            Dim CB As Control = ctl
-
             If ReadyControls.Contains("MemoCompany") Then Exit Sub
 
             Try
 
-                If CB.ContextMenu Is Nothing Then CB.ContextMenu = New ContextMenu()
+                If ctl.ContextMenu Is Nothing Then ctl.ContextMenu = New ContextMenu()
 
-                If Not CB.ContextMenu Is Nothing Then
+                If Not ctl.ContextMenu Is Nothing Then
 
                     For Each CME In ContextMenuEntries
 
                         If CME.View = enumViewType.Company Then
-                            AddToContextMenu(CB.ContextMenu, CME)
+                            AddToContextMenu(ctl.ContextMenu, CME)
                         End If
 
                         ReadyControls.Add("MemoCompany")
@@ -385,20 +369,18 @@ Public Class ContextMenuManager
         End If
 
         If ctl.GetType.ToString = "Act.Framework.ComponentModel.GroupMemoControl" Then
-            Dim CB As Control = ctl
-
             If ReadyControls.Contains("MemoGroup") Then Exit Sub
 
             Try
 
-                If CB.ContextMenu Is Nothing Then CB.ContextMenu = New ContextMenu()
+                If ctl.ContextMenu Is Nothing Then ctl.ContextMenu = New ContextMenu()
 
-                If Not CB.ContextMenu Is Nothing Then
+                If Not ctl.ContextMenu Is Nothing Then
 
                     For Each CME In ContextMenuEntries
 
                         If CME.View = enumViewType.Group Then
-                            AddToContextMenu(CB.ContextMenu, CME)
+                            AddToContextMenu(ctl.ContextMenu, CME)
                         End If
 
                         ReadyControls.Add("MemoGroup")
